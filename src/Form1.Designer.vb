@@ -1,0 +1,57 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents nametxtbox As System.Windows.Forms.TextBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents dragdropitem As System.Windows.Forms.CheckBox
+    Friend WithEvents accepttab As System.Windows.Forms.CheckBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents deffonttxtbox As System.Windows.Forms.TextBox
+    Friend WithEvents detecturl As System.Windows.Forms.CheckBox
+    Friend WithEvents wordwrap As System.Windows.Forms.CheckBox
+    Friend WithEvents defforecolorbttn As System.Windows.Forms.Button
+    Friend WithEvents deffontbttn As System.Windows.Forms.Button
+    Friend WithEvents defforecolortxtbox As System.Windows.Forms.TextBox
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents findmenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents txtfind As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents insertmenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Timer2 As System.Windows.Forms.Timer
+    Friend WithEvents NotifyIcon1 As System.Windows.Forms.NotifyIcon
+    Friend WithEvents notifyctxmenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents showapp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents hideapp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents read As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents newpass As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents loadback As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents backdata As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents clearbackup As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents aboutapp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents donate As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents exitapp2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents showtop As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents autosave As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents removeall As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnPageSetup As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents rtfctxmenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents cuts2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents copys2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents pastes2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents selects2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator12 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ClearClipboardToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents highlighter As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator13 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents highlightcolor As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents txtparagraph As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents insertimg As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FontDialog1 As System.Windows.Forms.FontDialog
+End Class
