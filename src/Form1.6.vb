@@ -89,10 +89,10 @@ Partial Public Class Form1
         Catch ex As Exception : MessageBox.Show(ex.Message, "Operation Failed", MessageBoxButtons.OK, MessageBoxIcon.Error) : End Try
     End Sub
     Private Sub txtfind_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtfind.Click, txtfind2.Click
-        ' Dialog5 is shown modeless with this form as Owner, so it stays above the editor while
-        ' the user keeps editing. The same conditions gate the menu items in
+        ' Dialog15, the find dialog, is shown modeless with this form as Owner, so it stays above
+        ' the editor while the user keeps editing. The same conditions gate the menu items in
         ' findmenu_DropDownOpening.
-        Try : If showtop.Checked = False And RichTextBox1.Text.Length > 0 Then : Dialog5.Owner = Me : Dialog5.Visible = True : End If
+        Try : If showtop.Checked = False And RichTextBox1.Text.Length > 0 Then : Dialog15.Owner = Me : Dialog15.Visible = True : End If
         Catch ex As Exception : MessageBox.Show(ex.Message, "Error Occoured", MessageBoxButtons.OK, MessageBoxIcon.Warning) : End Try
     End Sub
     Private Sub findmenu_DropDownOpening(ByVal sender As Object, ByVal e As System.EventArgs) Handles findmenu.DropDownOpening
