@@ -111,6 +111,13 @@ Partial Public Class Form1
             MessageBox.Show(ex.Message, "Operation Failed", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
     End Sub
+    Private Sub refreshbttn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles refreshbttn.Click
+        Try
+            WebBrowser1.Refresh()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Operation Failed", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End Try
+    End Sub
     Private Sub Tabcontrolctxmenu_Opening(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Tabcontrolctxmenu.Opening
         Try
             ' TabPage1 is the start page and has no file behind it. While the form is always on
