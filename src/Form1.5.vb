@@ -99,6 +99,7 @@ Partial Public Class Form1
             End If
             deffonttxtbox.Text = "Font Name: " & My.Settings.deffont.Name & "  , Font Size: " & My.Settings.deffont.Size
             defforecolortxtbox.Text = My.Settings.defforecolor.Name
+            RichTextBox1.Font = My.Settings.deffont : RichTextBox1.ForeColor = My.Settings.defforecolor
             ' This runs after the drag-drop setting above and overrides it. In read-only mode
             ' dropping stays off even when the dragdrop setting is on, so keep this order.
             If My.Settings.read Then : RichTextBox1.ReadOnly = True : read.Checked = True : RichTextBox1.EnableAutoDragDrop = False : RichTextBox1.AllowDrop = False
