@@ -173,10 +173,10 @@ Partial Public Class Form1
                 If Dialog6.ShowDialog() = Windows.Forms.DialogResult.OK Then
                     If datavalidate <> RichTextBox1.Rtf Then
                         If autosave.Checked = True And My.Settings.autosavefile = True Then
-                            If TabControl1.SelectedTab.Text.Contains(".rtf") Then
-                                RichTextBox1.SaveFile(OpenFileDialog1.FileName, RichTextBoxStreamType.RichText)
-                            ElseIf TabControl1.SelectedTab.Text.Contains(".txt") Then
-                                RichTextBox1.SaveFile(OpenFileDialog1.FileName, RichTextBoxStreamType.PlainText)
+                            If TabControl1.SelectedTab.Name.Contains(".rtf") Then
+                                RichTextBox1.SaveFile(defdir & "\" & TabControl1.SelectedTab.Name, RichTextBoxStreamType.RichText)
+                            ElseIf TabControl1.SelectedTab.Name.Contains(".txt") Then
+                                RichTextBox1.SaveFile(defdir & "\" & TabControl1.SelectedTab.Name, RichTextBoxStreamType.PlainText)
                             End If
                             fileopened = True : createtab()
                         ElseIf autosave.Checked = False And My.Settings.autosavefile = False Then
