@@ -185,6 +185,9 @@ Partial Public Class Form1
                     My.Computer.FileSystem.DeleteFile(delfile)
                     ' IndexOfKey looks up the tab by its Name, which is the note's file name.
                     TabControl1.TabPages.RemoveAt(TabControl1.TabPages.IndexOfKey(TabControl1.SelectedTab.Name))
+                    ' The Start Page is selected next: Mono selects the next tab without raising
+                    ' SelectedIndexChanged, which would leave the editor in the removed page.
+                    TabControl1.SelectedIndex = 0
                 ElseIf My.Computer.FileSystem.FileExists(delfile) = False Then
                     MessageBox.Show("This file cannot be found under Quick Notes file system.", "File Not Found", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 End If
@@ -204,17 +207,20 @@ Partial Public Class Form1
                     filesave()
                     filedelete = True
                     TabControl1.TabPages.RemoveAt(TabControl1.TabPages.IndexOfKey(TabControl1.SelectedTab.Name))
+                    TabControl1.SelectedIndex = 0
                     filedelete = False
                 ElseIf autosave.Checked = False AndAlso My.Settings.autosavefile = False Then
                     If MessageBox.Show("Changes made to this document have not been saved." & vbCrLf & " To save the changes, click No and then save the document from the File menu." & vbCrLf & " To continue without saving the changes, click Yes. Do you want to continue without saving the changes?", "Changes Not Saved", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
                         filedelete = True
                         TabControl1.TabPages.RemoveAt(TabControl1.TabPages.IndexOfKey(TabControl1.SelectedTab.Name))
+                        TabControl1.SelectedIndex = 0
                         filedelete = False
                     End If
                 End If
             ElseIf datavalidate = RichTextBox1.Rtf Then
                 filedelete = True
                 TabControl1.TabPages.RemoveAt(TabControl1.TabPages.IndexOfKey(TabControl1.SelectedTab.Name))
+                TabControl1.SelectedIndex = 0
                 filedelete = False
             End If
         Catch ex As Exception
