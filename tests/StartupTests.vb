@@ -1,0 +1,71 @@
+''' <summary>Issue 2: the start-up jobs.</summary>
+<TestFixture>
+Public Class StartupTests
+    Private Const Trial As String = "window: Product Not Activated: "
+    Private folderBefore As Boolean
+    Private startWindows As List(Of String)
+
+    <OneTimeSetUp>
+    Public Sub FirstStart()
+        folderBefore = Directory.Exists(Path.Combine(Environment.GetEnvironmentVariable("HOME"), "QuickNotes"))
+        startWindows = StartProgram(Click("No"))
+    End Sub
+
+    <Test>
+    Public Sub StartWarnsOfTheLaunchesLeftAndCountsEachStart()
+        Dim home = NewHome()
+        Dim first = RunProgram(home, 1, "start", "No")
+        Assert.That(first, Has.Some.StartsWith(Trial & "The application can now be launched only 4 time(s)").And.Contains("Would you like to activate the application now ?"))
+        Assert.That(first, Has.Member("main: TabPage1, tabs 1"))
+        Assert.That(RunProgram(home, 1, "start", "No"), Has.Some.StartsWith(Trial & "The application can now be launched only 3 time(s)"))
+    End Sub
+
+    <Test>
+    Public Sub StartAnsweredYesOpensProductActivationFirst()
+        Dim log = RunProgram(NewHome(), 1, "start", "Yes", "Close")
+        Assert.That(log.Where(Function(line) line.StartsWith("window: ")).Skip(1), [Is].EqualTo({"window: Dialog16"}))
+        Assert.That(log, Has.Member("main: TabPage1, tabs 1"))
+    End Sub
+
+    <Test>
+    Public Sub ExpiredTrialAnsweredNoEndsWithoutAWindow()
+        Dim log = RunProgram(NewHome(), 1, "expired", "No")
+        Assert.That(log, Has.Some.StartsWith(Trial & "Trial perod has expired."))
+        Assert.That(log, Has.None.StartsWith("main: "))
+    End Sub
+
+    <Test>
+    Public Sub ExpiredTrialRefusesAWrongKeyAndStaysRefused()
+        Dim log = RunProgram(NewHome(), 1, "expired", "Yes", "key:XXXXXYYYYYZZZZZ", "OK", "Close")
+        Assert.That(log.Where(Function(line) line.StartsWith("window: ")).Skip(1), [Is].EqualTo({"window: Dialog16", "window: Invalid Product Key: Invalid Product Key.", "window: Dialog16"}))
+        Assert.That(log, Has.None.StartsWith("main: "))
+    End Sub
+
+    <Test>
+    Public Sub FirstStartMakesTheNotesFolderAndWelcomes()
+        Assert.That(folderBefore, [Is].False)
+        Assert.That(Directory.Exists(Notes))
+        Assert.That(Window.NotifyIcon1.BalloonTipTitle, [Is].EqualTo("Welcome to Quick Notes"))
+        Assert.That(startWindows, [Is].EqualTo({"Product Not Activated: The application can now be launched only 4 time(s)" & vbCrLf & "Please activate the application to ensure uninterrupted use" & vbCrLf & "Would you like to activate the application now ?"}))
+    End Sub
+
+    <Test>
+    Public Sub LoadFilesOnStartupOpensTheNotesAndDeletesOtherFiles()
+        File.WriteAllText(Notes & "/alpha.txt", "one")
+        File.WriteAllText(Notes & "/beta.rtf", "{\rtf1 two}")
+        File.WriteAllText(Notes & "/stray.dat", "x")
+        Dim loading = My.MyProject.Forms.Dialog7
+        Dim shown As Boolean
+        AddHandler loading.VisibleChanged, Sub() shown = shown Or loading.Visible
+        Restart()
+        Assert.That(Window.TabControl1.TabPages.Cast(Of TabPage)().Select(Function(tab) tab.Text), [Is].EquivalentTo({"Start Page", "alpha", "beta"}))
+        Assert.That(shown, "Dialog7 was not shown")
+        Assert.That(File.Exists(Notes & "/stray.dat"), [Is].False)
+
+        Window.loadfiles.Checked = False
+        File.WriteAllText(Notes & "/stray.dat", "x")
+        Restart()
+        Assert.That(Window.TabControl1.TabCount, [Is].EqualTo(1))
+        Assert.That(Directory.GetFiles(Notes).Select(Function(name) Path.GetFileName(name)), [Is].EquivalentTo({"alpha.txt", "beta.rtf"}))
+    End Sub
+End Class
