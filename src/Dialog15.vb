@@ -41,6 +41,8 @@ Public Class Dialog15
                 start = start + 1
             End If
 
+            ' Mono's Find returns the match without selecting it, as Windows does: select it here.
+            If start > 0 Then Form1.RichTextBox1.Select(start - 1, TextBox1.Text.Length)
             ' start is 0 only after a failed Find, since a match at index 0 gives 1.
             If start = 0 Then
                 'Informing that the search is complete and nothing was found
