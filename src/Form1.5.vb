@@ -331,6 +331,9 @@ Partial Public Class Form1
         Try
             richtextbox2.Rtf = RichTextBox1.Rtf
             PrintPreviewDialog1.ShowDialog()
+            ' Mono's preview leaves its own print controller on the document, and a later Print
+            ' would only preview again: the document gets a standard controller back.
+            PrintDocument1.PrintController = New StandardPrintController()
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Error Occoured", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
