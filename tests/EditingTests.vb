@@ -11,12 +11,6 @@ Public Class EditingTests
         Window.autosave.PerformClick()
     End Sub
 
-    ''' <summary>Opens and closes a menu, so that its Opening handler sets its items.</summary>
-    Private Shared Sub Opened(ByVal menu As ToolStripDropDownItem)
-        menu.ShowDropDown()
-        menu.HideDropDown()
-    End Sub
-
     Private Shared Sub Typed(ByVal text As String)
         Window.RichTextBox1.Text = text
         Window.RichTextBox1.Select(0, 0)

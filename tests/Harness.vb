@@ -40,7 +40,7 @@ Module Harness
         Finally
             watcher.Stop()
         End Try
-        Assert.That(seen, Has.None.StartsWith("UNEXPECTED"), "a window opened that no reply was given for")
+        Assert.That(seen, Has.None.Match("^(UNEXPECTED|FAILED) "), "a window opened that no reply was given for, or a reply failed")
         Assert.That(replies, [Is].Empty, "fewer windows opened than replies given: " & String.Join(" / ", seen))
         Return New List(Of String)(seen)
     End Function
@@ -79,7 +79,12 @@ Module Harness
         busy = True
         top.BeginInvoke(New Action(Sub()
                                        busy = False
-                                       answer(top)
+                                       Try
+                                           answer(top)
+                                       Catch ex As Exception
+                                           seen.Add("FAILED " & name & ": " & ex.Message)
+                                           top.DialogResult = DialogResult.Cancel
+                                       End Try
                                        If top.Visible AndAlso Not CBool(closing.GetValue(top)) Then handled.Remove(top)
                                    End Sub))
     End Sub
@@ -164,5 +169,11 @@ Module Harness
                                                                           d.TextBox1.Text = name
                                                                           d.RadioButton2.Checked = plain
                                                                       End Sub))
+    End Sub
+
+    ''' <summary>Opens and closes a menu, so that its Opening handler sets its items.</summary>
+    Sub Opened(ByVal menu As ToolStripDropDownItem)
+        menu.ShowDropDown()
+        menu.HideDropDown()
     End Sub
 End Module
