@@ -7,12 +7,25 @@ Namespace My
     End Class
 
     ''' <summary>
-    ''' The usual local file settings provider, except that a setting still at its built-in default
-    ''' is not written. Mono's provider would write it as an empty value, which reads back as
-    ''' Color.Empty, 0 or an empty font instead of the default.
+    ''' The usual local file settings provider, mended where Mono's loses settings: a setting still
+    ''' at its built-in default is not written (Mono's would write it as an empty value, which reads
+    ''' back as Color.Empty, 0 or an empty font instead of the default), and the backup is read back.
     ''' </summary>
     Friend Class DefaultsKeptSettingsProvider
         Inherits LocalFileSettingsProvider
+
+        Public Overrides Function GetPropertyValues(ByVal context As SettingsContext, ByVal properties As SettingsPropertyCollection) As SettingsPropertyValueCollection
+            Dim values As SettingsPropertyValueCollection = MyBase.GetPropertyValues(context, properties)
+            For Each value As SettingsPropertyValue In values
+                ' Mono writes an Object setting (the backup) as the XML of the string it holds, then
+                ' reads that XML back as an Object and gets Nothing: read it as the string it is.
+                Dim stored As String = TryCast(value.SerializedValue, String)
+                If value.Property.PropertyType Is GetType(Object) AndAlso stored IsNot Nothing AndAlso stored.Trim().StartsWith("<string") Then
+                    value.PropertyValue = New Xml.Serialization.XmlSerializer(GetType(String)).Deserialize(New IO.StringReader(stored.Trim()))
+                End If
+            Next
+            Return values
+        End Function
 
         Public Overrides Sub SetPropertyValues(ByVal context As SettingsContext, ByVal values As SettingsPropertyValueCollection)
             Dim changed As New SettingsPropertyValueCollection
