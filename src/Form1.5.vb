@@ -46,8 +46,10 @@ Partial Public Class Form1
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
+            RichTextBox1.Font = My.Settings.deffont : RichTextBox1.ForeColor = My.Settings.defforecolor
             ' The editor is cleared before the snapshot so that datavalidate matches an empty
-            ' document. All later change checks compare against this baseline.
+            ' document, in the default font and colour. All later change checks compare against this
+            ' baseline.
             RichTextBox1.Clear()
             datavalidate = Nothing
             datavalidate = RichTextBox1.Rtf
@@ -99,11 +101,10 @@ Partial Public Class Form1
             End If
             deffonttxtbox.Text = "Font Name: " & My.Settings.deffont.Name & "  , Font Size: " & My.Settings.deffont.Size
             defforecolortxtbox.Text = My.Settings.defforecolor.Name
-            RichTextBox1.Font = My.Settings.deffont : RichTextBox1.ForeColor = My.Settings.defforecolor
-            ' This runs after the drag-drop setting above and overrides it. In read-only mode
-            ' dropping stays off even when the dragdrop setting is on, so keep this order.
+            ' This runs after the drag-drop setting above. In read-only mode dropping stays off even
+            ' when the dragdrop setting is on, so keep this order; otherwise the setting stands.
             If My.Settings.read Then : RichTextBox1.ReadOnly = True : read.Checked = True : RichTextBox1.EnableAutoDragDrop = False : RichTextBox1.AllowDrop = False
-            ElseIf Not My.Settings.read Then : RichTextBox1.ReadOnly = False : read.Checked = False : RichTextBox1.EnableAutoDragDrop = True : RichTextBox1.AllowDrop = True
+            ElseIf Not My.Settings.read Then : RichTextBox1.ReadOnly = False : read.Checked = False : RichTextBox1.EnableAutoDragDrop = My.Settings.dragdrop : RichTextBox1.AllowDrop = My.Settings.dragdrop
             End If
             If My.Settings.autosavefile Then : autosave.Checked = True
             ElseIf Not My.Settings.autosavefile Then : autosave.Checked = False
