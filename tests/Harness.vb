@@ -118,6 +118,10 @@ Module Harness
         Dim onStartup = GetType(WindowsFormsApplicationBase).GetMethod("OnStartup", BindingFlags.NonPublic Or BindingFlags.Instance)
         Dim shown = Answering(Sub() started = onStartup.Invoke(My.MyProject.Application, New Object() {New StartupEventArgs(New ObjectModel.ReadOnlyCollection(Of String)(New String() {}))}), answers)
         If started Then Window.Show() : Application.DoEvents()
+        ' The pointer waits in a corner: a window that Mono leaves behind a form it has made anew
+        ' (Show Minimize, Maximize & Close does so) would otherwise pass mouse moves to the form
+        ' that ended before this start.
+        Cursor.Position = Point.Empty
         Return shown
     End Function
 
@@ -131,10 +135,13 @@ Module Harness
     End Sub
 
     Sub Restart(ByVal ending As Action, ByVal ParamArray answers() As Action(Of Form))
-        Answering(ending, answers)
-        GetType(WindowsFormsApplicationBase).GetMethod("OnShutdown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(My.MyProject.Application, Nothing)
-        My.Settings.Reload()
-        StartProgram(Click("No"))
+        Try
+            Answering(ending, answers)
+        Finally
+            GetType(WindowsFormsApplicationBase).GetMethod("OnShutdown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(My.MyProject.Application, Nothing)
+            My.Settings.Reload()
+            StartProgram(Click("No"))
+        End Try
     End Sub
 
     ''' <summary>A new, empty folder to serve as HOME for a program run of its own.</summary>
