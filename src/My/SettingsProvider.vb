@@ -16,12 +16,15 @@ Namespace My
 
         Public Overrides Function GetPropertyValues(ByVal context As SettingsContext, ByVal properties As SettingsPropertyCollection) As SettingsPropertyValueCollection
             Dim values As SettingsPropertyValueCollection = MyBase.GetPropertyValues(context, properties)
+            ' Mono writes an Object setting (the backup) as the XML of the string it holds, then reads
+            ' that XML back as an Object and gets Nothing: read it as the string it is. Only such a
+            ' setting is looked at, since reading a value not stored would turn it into an empty one.
             For Each value As SettingsPropertyValue In values
-                ' Mono writes an Object setting (the backup) as the XML of the string it holds, then
-                ' reads that XML back as an Object and gets Nothing: read it as the string it is.
-                Dim stored As String = TryCast(value.SerializedValue, String)
-                If value.Property.PropertyType Is GetType(Object) AndAlso stored IsNot Nothing AndAlso stored.Trim().StartsWith("<string") Then
-                    value.PropertyValue = New Xml.Serialization.XmlSerializer(GetType(String)).Deserialize(New IO.StringReader(stored.Trim()))
+                If value.Property.PropertyType Is GetType(Object) Then
+                    Dim stored As String = TryCast(value.SerializedValue, String)
+                    If stored IsNot Nothing AndAlso stored.Trim().StartsWith("<string") Then
+                        value.PropertyValue = New Xml.Serialization.XmlSerializer(GetType(String)).Deserialize(New IO.StringReader(stored.Trim()))
+                    End If
                 End If
             Next
             Return values
