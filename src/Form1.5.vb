@@ -331,9 +331,12 @@ Partial Public Class Form1
     Private Sub btnPrintPreview_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPrintPreview.Click
         Try
             richtextbox2.Rtf = RichTextBox1.Rtf
+            ' Mono's preview keeps a print controller with a status dialog that it finds on the
+            ' document (printing leaves one) and prints to the printer with it, and it leaves its own
+            ' controller behind, so that a later Print only previews: the preview starts and ends
+            ' with a standard controller.
+            PrintDocument1.PrintController = New StandardPrintController()
             PrintPreviewDialog1.ShowDialog()
-            ' Mono's preview leaves its own print controller on the document, and a later Print
-            ' would only preview again: the document gets a standard controller back.
             PrintDocument1.PrintController = New StandardPrintController()
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Error Occoured", MessageBoxButtons.OK, MessageBoxIcon.Error)
