@@ -171,9 +171,12 @@ Public Class NotesTests
     <Test>
     Public Sub CloseTakesTheTabAndLeavesTheFile()
         NewNote("Shut")
+        NewNote("Next")
+        Window.TabControl1.SelectedTab = Tab("Shut")
         Answering(Sub() Window.closetab.PerformClick())
         Assert.That(Tab("Shut"), [Is].Null)
         Assert.That(File.Exists(Notes & "/Shut.rtf"))
+        Assert.That(Window.TabControl1.SelectedIndex, [Is].EqualTo(0), "the Start Page shows next")
     End Sub
 
     <Test>

@@ -79,9 +79,11 @@ Public Class PrintingTests
     End Sub
 
     <Test>
-    Public Sub PrintSendsEveryLineOfTheNoteToThePrinterOnce()
+    Public Sub PrintAfterAPreviewSendsEveryLineOfTheNoteToThePrinterOnce()
         NewNote("Printed")
         Window.RichTextBox1.Text = LongNote
+        Dim inked As Boolean() = Nothing
+        Previewed(inked)
         Dim started = Date.Now.AddSeconds(-1)
         Answering(Sub() Window.btnPrint.PerformClick(), Click("OK"))
         Dim printed As String = Nothing
