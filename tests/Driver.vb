@@ -26,7 +26,10 @@ Module Driver
     Private Function Reply(ByVal caption As String) As Action(Of Form)
         If Not caption.StartsWith("key:") Then Return Click(caption)
         Return Sub(f)
-                   DirectCast(f, Dialog16).code1.Text = caption.Substring(4)
+                   Dim activation = DirectCast(f, Dialog16)
+                   activation.code1.Text = caption.Substring(4)
+                   ' Its timer turns Activate on once a box holds text.
+                   Do Until activation.activatebttn.Enabled : Application.DoEvents() : Loop
                    Press(f, "Activate")
                End Sub
     End Function
