@@ -281,6 +281,12 @@ Partial Public Class Form1
         End Try
     End Sub
 
+    Private Sub domain_ProcessExit(ByVal sender As Object, ByVal e As System.EventArgs) Handles domain.ProcessExit
+        ' For Mono: a tray icon still up at the end is taken down by the finalizer, which then hangs
+        ' the ending process or throws, so it is taken down here first.
+        NotifyIcon1.Dispose()
+    End Sub
+
     Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
         Try
             ' Resetting to 0 makes every print or preview run start from the first character.

@@ -25,6 +25,10 @@ Partial Public Class Form1
     ''' </summary>
     Dim normalexit As Boolean = False
     ''' <summary>
+    ''' Raises ProcessExit, which every way of ending the program passes, a refused start included.
+    ''' </summary>
+    Private WithEvents domain As AppDomain = AppDomain.CurrentDomain
+    ''' <summary>
     ''' An Integer field starts at 0 until code in this class assigns it.
     ''' </summary>
     Dim checkPrint As Integer
