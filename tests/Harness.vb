@@ -135,10 +135,13 @@ Module Harness
     End Sub
 
     Sub Restart(ByVal ending As Action, ByVal ParamArray answers() As Action(Of Form))
+        Dim ended = Window
         Try
             Answering(ending, answers)
         Finally
             GetType(WindowsFormsApplicationBase).GetMethod("OnShutdown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(My.MyProject.Application, Nothing)
+            ' As the process's end does (see TrayIcon below).
+            ended.NotifyIcon1.Dispose()
             My.Settings.Reload()
             StartProgram(Click("No"))
         End Try
@@ -151,7 +154,9 @@ Module Harness
 
     ''' <summary>
     ''' Runs the program in a process of its own with this HOME (see Driver) and returns the lines
-    ''' that its runs added to the log, once the given number of runs have ended.
+    ''' that its runs added to the log, once the given number of runs have ended and the process
+    ''' itself has ended soon after, with a last line "exit code N". A process that does not end is
+    ''' killed.
     ''' </summary>
     Function RunProgram(ByVal home As String, ByVal runs As Integer, ByVal ParamArray args() As String) As String()
         Dim log = Path.Combine(home, "driver.log")
@@ -159,15 +164,21 @@ Module Harness
         Dim run As New ProcessStartInfo("mono", """" & GetType(Driver).Assembly.Location & """ " & String.Join(" ", args)) With {.UseShellExecute = False}
         run.EnvironmentVariables("HOME") = home
         run.EnvironmentVariables("MONO_IOMAP") = "all"
-        Process.Start(run).Dispose()
-        Dim added() As String = {}
-        Dim deadline = Date.Now.AddSeconds(90)
-        Do Until added.Count(Function(line) line = "end") = runs
-            Assert.That(Date.Now, [Is].LessThan(deadline), "the program did not end: " & String.Join(" / ", added))
-            Threading.Thread.Sleep(200)
-            If File.Exists(log) Then added = File.ReadAllLines(log).Skip(before).ToArray()
-        Loop
-        Return added
+        Using program = Process.Start(run)
+            Try
+                Dim added() As String = {}
+                Dim deadline = Date.Now.AddSeconds(90)
+                Do Until added.Count(Function(line) line = "end") = runs
+                    Assert.That(Date.Now, [Is].LessThan(deadline), "the program did not end: " & String.Join(" / ", added))
+                    Threading.Thread.Sleep(200)
+                    If File.Exists(log) Then added = File.ReadAllLines(log).Skip(before).ToArray()
+                Loop
+                Assert.That(program.WaitForExit(5000), "the process still runs after its Main returned")
+                Return added.Concat({"exit code " & program.ExitCode}).ToArray()
+            Finally
+                If Not program.HasExited Then program.Kill()
+            End Try
+        End Using
     End Function
 
     ''' <summary>Makes a note through File > New, as Rich Text or as Plain Text.</summary>
@@ -184,3 +195,15 @@ Module Harness
         menu.HideDropDown()
     End Sub
 End Module
+
+''' <summary>
+''' The program takes its tray icon down as its process ends (Form1.domain_ProcessExit); a test run
+''' in this process ends by unloading its domain instead, which hangs under Mono with the icon up.
+''' </summary>
+<SetUpFixture>
+Public Class TrayIcon
+    <OneTimeTearDown>
+    Public Sub TakeDown()
+        Window.NotifyIcon1.Dispose()
+    End Sub
+End Class

@@ -11,13 +11,16 @@ Public Class StartupTests
         startWindows = StartProgram(Click("No"))
     End Sub
 
+    ''' <summary>Each run ends through Exit (the window's close box); issue 10: its process ends, without an error, every time.</summary>
     <Test>
     Public Sub StartWarnsOfTheLaunchesLeftAndCountsEachStart()
         Dim home = NewHome()
         Dim first = RunProgram(home, 1, "start", "No")
         Assert.That(first, Has.Some.StartsWith(Trial & "The application can now be launched only 4 time(s)").And.Contains("Would you like to activate the application now ?"))
-        Assert.That(first, Has.Member("main: TabPage1, tabs 1"))
-        Assert.That(RunProgram(home, 1, "start", "No"), Has.Some.StartsWith(Trial & "The application can now be launched only 3 time(s)"))
+        Assert.That(first, Has.Member("main: TabPage1, tabs 1").And.Member("exit code 0"))
+        For launches = 3 To 1 Step -1
+            Assert.That(RunProgram(home, 1, "start", "No"), Has.Member("exit code 0").And.Some.StartsWith(Trial & "The application can now be launched only " & launches & " time(s)"))
+        Next
     End Sub
 
     <Test>
@@ -27,11 +30,14 @@ Public Class StartupTests
         Assert.That(log, Has.Member("main: TabPage1, tabs 1"))
     End Sub
 
+    ''' <summary>Issue 10: the refused start's process ends, without an error, every time.</summary>
     <Test>
     Public Sub ExpiredTrialAnsweredNoEndsWithoutAWindow()
-        Dim log = RunProgram(NewHome(), 1, "expired", "No")
-        Assert.That(log, Has.Some.StartsWith(Trial & "Trial perod has expired."))
-        Assert.That(log, Has.None.StartsWith("main: "))
+        For run = 1 To 4
+            Dim log = RunProgram(NewHome(), 1, "expired", "No")
+            Assert.That(log, Has.Some.StartsWith(Trial & "Trial perod has expired."))
+            Assert.That(log, Has.Member("exit code 0").And.None.StartsWith("main: "))
+        Next
     End Sub
 
     <Test>
