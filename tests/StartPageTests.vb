@@ -89,7 +89,8 @@ Public Class StartPageTests
                       Window.stopbttn.PerformClick()
                       Window.refreshbttn.PerformClick()
                       Assert.That(Window.currentfile.Text, [Is].EqualTo("Help && Support"))
-                      Application.DoEvents()
+                      ' Timer2 sets the buttons from the history once its tick is due.
+                      Threading.Thread.Sleep(50) : Application.DoEvents()
                       Assert.That(Window.backbttn.Enabled Or Window.fwdbttn.Enabled, [Is].False, "no page history under Mono")
                       Window.TabControl2.SelectedTab = Window.TabPage4
                       Assert.That(Window.currentfile.Text, [Is].EqualTo("Contact Us / Feedback"))
