@@ -7,7 +7,7 @@ Public Class Dialog6
             ListBox1.Items.Clear()
             For Each foundFile As String In My.Computer.FileSystem.GetFiles(Form1.defdir)
                 Dim fi As New IO.FileInfo(foundFile)
-                If (fi.Extension = ".rtf" Or fi.Extension = ".txt") And Not Form1.TabControl1.TabPages.ContainsKey(fi.Name) Then
+                If (fi.Extension.ToLower() = ".rtf" Or fi.Extension.ToLower() = ".txt") And Not Form1.TabControl1.TabPages.ContainsKey(fi.Name) Then
                     ListBox1.Items.Add(fi.Name)
                 End If
             Next

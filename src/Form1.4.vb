@@ -34,13 +34,13 @@ Partial Public Class Form1
             Dim des As New FileInfo(f)
             ' The extension decides the stream type. Any extension other than .rtf or .txt writes
             ' nothing, but the status line below still reads the file dates.
-            If des.Extension = ".rtf" Then
+            If des.Extension.ToLower() = ".rtf" Then
                 RichTextBox1.SaveFile(defdir & "\" & des.Name, RichTextBoxStreamType.RichText)
                 datavalidate = Nothing
                 ' datavalidate always keeps the Rtf form of the editor right after a save or load,
                 ' even for .txt files.
                 datavalidate = RichTextBox1.Rtf
-            ElseIf des.Extension = ".txt" Then
+            ElseIf des.Extension.ToLower() = ".txt" Then
                 RichTextBox1.SaveFile(defdir & "\" & des.Name, RichTextBoxStreamType.PlainText)
                 datavalidate = Nothing
                 datavalidate = RichTextBox1.Rtf
@@ -64,11 +64,11 @@ Partial Public Class Form1
                 If My.Computer.FileSystem.FileExists(fs) Then
 
 
-                    If fle.Extension = ".rtf" Then
+                    If fle.Extension.ToLower() = ".rtf" Then
                         RichTextBox1.LoadFile(fs, RichTextBoxStreamType.RichText)
                         datavalidate = Nothing
                         datavalidate = RichTextBox1.Rtf
-                    ElseIf fle.Extension = ".txt" Then
+                    ElseIf fle.Extension.ToLower() = ".txt" Then
                         RichTextBox1.LoadFile(fs, RichTextBoxStreamType.PlainText)
                         datavalidate = Nothing
                         datavalidate = RichTextBox1.Rtf
@@ -78,11 +78,11 @@ Partial Public Class Form1
                     ' A missing file is created empty in the tab's format, so the dates in the
                     ' status line refer to a real file.
                     RichTextBox1.Clear()
-                    If fle.Extension = ".rtf" Then
+                    If fle.Extension.ToLower() = ".rtf" Then
                         RichTextBox1.SaveFile(fs, RichTextBoxStreamType.RichText)
                         datavalidate = Nothing
                         datavalidate = RichTextBox1.Rtf
-                    ElseIf fle.Extension = ".txt" Then
+                    ElseIf fle.Extension.ToLower() = ".txt" Then
                         RichTextBox1.SaveFile(fs, RichTextBoxStreamType.PlainText)
                         datavalidate = Nothing
                         datavalidate = RichTextBox1.Rtf
@@ -98,11 +98,11 @@ Partial Public Class Form1
                 Dim des As New FileInfo(f)
                 If My.Computer.FileSystem.FileExists(f) Then
 
-                    If des.Extension = ".rtf" Then
+                    If des.Extension.ToLower() = ".rtf" Then
                         RichTextBox1.LoadFile(f, RichTextBoxStreamType.RichText)
                         datavalidate = Nothing
                         datavalidate = RichTextBox1.Rtf
-                    ElseIf des.Extension = ".txt" Then
+                    ElseIf des.Extension.ToLower() = ".txt" Then
                         RichTextBox1.LoadFile(f, RichTextBoxStreamType.PlainText)
                         datavalidate = Nothing
                         datavalidate = RichTextBox1.Rtf

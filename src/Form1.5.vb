@@ -174,9 +174,9 @@ Partial Public Class Form1
                 If Dialog6.ShowDialog() = Windows.Forms.DialogResult.OK Then
                     If datavalidate <> RichTextBox1.Rtf Then
                         If autosave.Checked = True And My.Settings.autosavefile = True Then
-                            If TabControl1.SelectedTab.Name.Contains(".rtf") Then
+                            If TabControl1.SelectedTab.Name.ToLower().Contains(".rtf") Then
                                 RichTextBox1.SaveFile(defdir & "\" & TabControl1.SelectedTab.Name, RichTextBoxStreamType.RichText)
-                            ElseIf TabControl1.SelectedTab.Name.Contains(".txt") Then
+                            ElseIf TabControl1.SelectedTab.Name.ToLower().Contains(".txt") Then
                                 RichTextBox1.SaveFile(defdir & "\" & TabControl1.SelectedTab.Name, RichTextBoxStreamType.PlainText)
                             End If
                             fileopened = True : createtab()

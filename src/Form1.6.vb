@@ -26,16 +26,16 @@ Partial Public Class Form1
             ' A .txt tab turns off font, paragraph, highlighter and highlight colour. The .txt
             ' test comes first, so a .txt tab stays fully disabled even when showtop is checked.
             ' With showtop on an .rtf tab, only the highlighter stays available.
-            If (TabControl1.SelectedTab.Name.Contains(".txt") Or showtop.Checked = True) Then
+            If (TabControl1.SelectedTab.Name.ToLower().Contains(".txt") Or showtop.Checked = True) Then
                 txtfont.Enabled = False : txtparagraph.Enabled = False
-                If Me.TabControl1.SelectedTab.Name.Contains(".txt") Then
+                If Me.TabControl1.SelectedTab.Name.ToLower().Contains(".txt") Then
                     highlighter.Enabled = False
                     highlightcolor.Enabled = False
                 ElseIf showtop.Checked = True Then
                     highlighter.Enabled = True
                     highlightcolor.Enabled = False
                 End If
-            ElseIf TabControl1.SelectedTab.Name.Contains(".rtf") Then
+            ElseIf TabControl1.SelectedTab.Name.ToLower().Contains(".rtf") Then
                 If showtop.Checked = True Then
                     txtfont.Enabled = False
                     highlighter.Enabled = True
@@ -109,9 +109,9 @@ Partial Public Class Form1
     Private Sub Insermenu_DropDownOpening(ByVal sender As Object, ByVal e As System.EventArgs) Handles insertmenu.DropDownOpening
         ' The image item depends on My.Settings.read, not on the read menu check. A tab with
         ' neither extension and both flags off matches no branch and keeps the previous state.
-        Try : If Me.TabControl1.SelectedTab.Name.Contains(".rtf") And showtop.Checked = False And My.Settings.read = False Then
+        Try : If Me.TabControl1.SelectedTab.Name.ToLower().Contains(".rtf") And showtop.Checked = False And My.Settings.read = False Then
                 insertimg.Enabled = True
-            ElseIf TabControl1.SelectedTab.Name.Contains(".txt") Or showtop.Checked = True Or My.Settings.read = True Then
+            ElseIf TabControl1.SelectedTab.Name.ToLower().Contains(".txt") Or showtop.Checked = True Or My.Settings.read = True Then
                 insertimg.Enabled = False : End If
         Catch ex As Exception : MessageBox.Show(ex.Message, "Error Occoured", MessageBoxButtons.OK, MessageBoxIcon.Warning) : End Try
     End Sub

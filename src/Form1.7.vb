@@ -157,14 +157,14 @@ Partial Public Class Form1
             ' .rtf and .txt notes are renamed, and the extension is kept.
             Dim file As New FileInfo(defdir & "\" & TabControl1.SelectedTab.Name)
             If Dialog8.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                If file.Extension = ".rtf" Then
+                If file.Extension.ToLower() = ".rtf" Then
                     ' The file is renamed before the tab, so if the rename throws, the tab still
                     ' matches the file on disk. The tab Name must change too, because every later
                     ' path is built from it.
                     My.Computer.FileSystem.RenameFile(defdir & "\" & TabControl1.SelectedTab.Name, Dialog8.TextBox1.Text & ".rtf")
                     TabControl1.SelectedTab.Name = Dialog8.TextBox1.Text & ".rtf"
                     TabControl1.SelectedTab.Text = Dialog8.TextBox1.Text
-                ElseIf file.Extension = ".txt" Then
+                ElseIf file.Extension.ToLower() = ".txt" Then
                     My.Computer.FileSystem.RenameFile(defdir & "\" & TabControl1.SelectedTab.Name, Dialog8.TextBox1.Text & ".txt")
                     TabControl1.SelectedTab.Name = Dialog8.TextBox1.Text & ".txt"
                     TabControl1.SelectedTab.Text = Dialog8.TextBox1.Text

@@ -53,6 +53,7 @@ Public Class NotesTests
     <Test>
     Public Sub OpenListsTheClosedNotesAndOpensTheChosenOne()
         File.WriteAllText(Notes & "/Recipe.txt", "eggs")
+        File.WriteAllText(Notes & "/Old.RTF", "{\rtf1 old}")
         NewNote("Diary")
         Dim listed As String() = {}
         Dim shown = Answering(Sub() Window.openfile.PerformClick(),
@@ -61,7 +62,7 @@ Public Class NotesTests
                 Press(d, "OK")
             End Sub, Click("OK"), Chosen("Recipe.txt"))
         Assert.That(shown(1), [Is].EqualTo("No Document Selected: Please select a document to open."))
-        Assert.That(listed, Has.Member("Recipe.txt").And.No.Member("Diary.rtf"))
+        Assert.That(listed, Has.Member("Recipe.txt").And.Member("Old.RTF").And.No.Member("Diary.rtf"))
         Assert.That(Window.TabControl1.SelectedTab.Text, [Is].EqualTo("Recipe"))
         Assert.That(Window.RichTextBox1.Text, [Is].EqualTo("eggs"))
     End Sub

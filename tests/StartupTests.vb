@@ -60,18 +60,22 @@ Public Class StartupTests
         File.WriteAllText(Notes & "/alpha.txt", "one")
         File.WriteAllText(Notes & "/beta.rtf", "{\rtf1 two}")
         File.WriteAllText(Notes & "/stray.dat", "x")
+        File.WriteAllText(Notes & "/gamma.TXT", "three")
         Dim loading = My.MyProject.Forms.Dialog7
         Dim shown As Boolean
         AddHandler loading.VisibleChanged, Sub() shown = shown Or loading.Visible
         Restart()
-        Assert.That(Window.TabControl1.TabPages.Cast(Of TabPage)().Select(Function(tab) tab.Text), [Is].EquivalentTo({"Start Page", "alpha", "beta"}))
+        Assert.That(Window.TabControl1.TabPages.Cast(Of TabPage)().Select(Function(tab) tab.Text), [Is].EquivalentTo({"Start Page", "alpha", "beta", "gamma"}))
         Assert.That(shown, "Dialog7 was not shown")
         Assert.That(File.Exists(Notes & "/stray.dat"), [Is].False)
+        ' Issue 14: a note's extension in capitals is a note all the same.
+        Window.TabControl1.SelectedIndex = Window.TabControl1.TabPages.IndexOfKey("gamma.TXT")
+        Assert.That(Window.RichTextBox1.Text, [Is].EqualTo("three"))
 
         Window.loadfiles.Checked = False
         File.WriteAllText(Notes & "/stray.dat", "x")
         Restart()
         Assert.That(Window.TabControl1.TabCount, [Is].EqualTo(1))
-        Assert.That(Directory.GetFiles(Notes).Select(Function(name) Path.GetFileName(name)), [Is].EquivalentTo({"alpha.txt", "beta.rtf"}))
+        Assert.That(Directory.GetFiles(Notes).Select(Function(name) Path.GetFileName(name)), [Is].EquivalentTo({"alpha.txt", "beta.rtf", "gamma.TXT"}))
     End Sub
 End Class

@@ -73,7 +73,7 @@ Partial Class MyApplication
                     For Each foundFile As String In My.Computer.FileSystem.GetFiles(Form1.defdir, FileIO.SearchOption.SearchAllSubDirectories)
                         Dim fi As New FileInfo(foundFile)
                         My.Application.DoEvents()
-                        If fi.Extension = ".rtf" Or fi.Extension = ".txt" Then
+                        If fi.Extension.ToLower() = ".rtf" Or fi.Extension.ToLower() = ".txt" Then
                             Form1.newfilename = fi.Name
                             My.Application.DoEvents()
                             ' This drops only the last extension, so "a.b.txt" becomes "a.b".
@@ -102,7 +102,7 @@ Partial Class MyApplication
                 For Each foundFile As String In My.Computer.FileSystem.GetFiles(Form1.defdir, FileIO.SearchOption.SearchAllSubDirectories)
                     Dim fi As New FileInfo(foundFile)
                     My.Application.DoEvents()
-                    If fi.Extension <> ".rtf" And fi.Extension <> ".txt" Then
+                    If fi.Extension.ToLower() <> ".rtf" And fi.Extension.ToLower() <> ".txt" Then
                         My.Computer.FileSystem.DeleteFile(foundFile)
                         My.Application.DoEvents()
                     End If
