@@ -6,14 +6,15 @@ Public Class Dialog15
 
     Private Sub find_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles find.Click
         Try
+            ' A document shortened below start is searched from its end, so the search ends there
+            ' and the next one starts from the top.
+            start = Math.Min(start, Form1.RichTextBox1.TextLength)
             'Performing a basic search for the string provided in textbox1
             If casechk.Checked = True And wholewordchk.Checked = False Then
                 ' Clearing the selection first means a failed Find leaves SelectionLength at 0,
                 ' which keeps Replace disabled.
                 Form1.RichTextBox1.DeselectAll()
                 Form1.RichTextBox1.Focus()
-                ' If the document has been shortened below start, Find throws and the catch below
-                ' reports it.
                 start = Form1.RichTextBox1.Find(TextBox1.Text, start, RichTextBoxFinds.MatchCase)
                 ' Find returns -1 when nothing matches, so start becomes 0, which triggers the
                 ' message below and restarts the next search from the top. A match at index 12
