@@ -126,7 +126,7 @@ Partial Public Class Form1
                 Dim bitmapFormat As DataFormats.Format = DataFormats.GetFormat(DataFormats.Bitmap) : My.Computer.Clipboard.Clear()
                 ' Paste is given the Bitmap format so the image is pasted as a picture. The
                 ' clipboard is then cleared before the saved data object is put back.
-                My.Computer.Clipboard.SetImage(bmp) : RichTextBox1.Paste(bitmapFormat) : My.Computer.Clipboard.Clear()
+                My.Computer.Clipboard.SetImage(bmp) : RichTextBox1.Paste(bitmapFormat) : My.Computer.Clipboard.Clear() : bmp.Dispose()
                 My.Computer.Clipboard.SetDataObject(clpdata) : End If
         Catch ex As Exception : MessageBox.Show(ex.Message, "Error Occoured", MessageBoxButtons.OK, MessageBoxIcon.Warning) : End Try
     End Sub
