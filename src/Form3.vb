@@ -13,7 +13,7 @@ Public Class Form3
     Private Sub downloadbttn_Click(ByVal sender As Object, ByVal e As EventArgs) Handles downloadbttn.Click
         Try
             If MessageBox.Show("Please close this version of Quick Notes before installing the newer version.", "Information", MessageBoxButtons.OK, MessageBoxIcon.Information) = Windows.Forms.DialogResult.OK Then
-                WebBrowser1.Navigate("http://www.prisabex.com/Documents/QuickNotesSetup.zip")
+                WebBrowser1.Navigate("https://www.prisabex.com/Documents/QuickNotesSetup.zip")
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Error Occoured", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -24,7 +24,7 @@ Public Class Form3
     Private Sub WebBrowser1_DocumentCompleted(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserDocumentCompletedEventArgs) Handles WebBrowser1.DocumentCompleted
         Try
             If WebBrowser1.DocumentTitle = "Updates" Then
-                If WebBrowser1.DocumentText.Contains("QuickNotesR" & My.Application.Info.Version.Revision) = False Then
+                If System.Text.RegularExpressions.Regex.IsMatch(WebBrowser1.DocumentText, "QuickNotesR" & My.Application.Info.Version.Revision & "(?!\d)") = False Then
                     Me.Visible = True
                     downloadbttn.Focus()
                 Else
