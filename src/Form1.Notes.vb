@@ -1,3 +1,5 @@
+Option Explicit On
+Imports System.Windows.Forms
 Imports System.IO
 Imports System.Drawing.Printing
 Imports RichTextBoxPrintCtrl
