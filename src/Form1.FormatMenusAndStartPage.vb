@@ -106,7 +106,7 @@ Partial Public Class Form1
         If showtop.Checked = False And RichTextBox1.Text.Length > 0 Then : Dialog15.Owner = Me : Dialog15.Visible = True : End If
     End Sub
 
-    Private Sub Insermenu_DropDownOpening(ByVal sender As Object, ByVal e As System.EventArgs) Handles insertmenu.DropDownOpening
+    Private Sub insertmenu_DropDownOpening(ByVal sender As Object, ByVal e As System.EventArgs) Handles insertmenu.DropDownOpening
         ' The image item depends on My.Settings.read, not on the read menu check. A tab with
         ' neither extension and both flags off matches no branch and keeps the previous state.
         Try : If Me.TabControl1.SelectedTab.Name.ToLower().Contains(".rtf") And showtop.Checked = False And My.Settings.read = False Then
@@ -173,7 +173,7 @@ Partial Public Class Form1
         Catch ex As Exception : MessageBox.Show(ex.Message, "Error Occoured", MessageBoxButtons.OK, MessageBoxIcon.Warning) : End Try
     End Sub
 
-    Private Sub TabPage1_Enter_Tabpae2_SelectionIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabPage1.Enter, TabControl2.SelectedIndexChanged
+    Private Sub TabPage1_Enter_TabControl2_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabPage1.Enter, TabControl2.SelectedIndexChanged
         ' Timer2 runs only while TabPage1 is shown. TabPage1_Leave stops it.
         Try : Timer2.Enabled = True
             If Me.TabControl2.SelectedTab.Name = "TabPage2" Then : progressbar2.Visible = False
@@ -209,7 +209,7 @@ Partial Public Class Form1
         Catch ex As Exception : MessageBox.Show(ex.Message, "Error Occoured", MessageBoxButtons.OK, MessageBoxIcon.Warning) : End Try
     End Sub
 
-    Private Sub deffoecolor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles defforecolorbttn.Click
+    Private Sub defforecolor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles defforecolorbttn.Click
         Try
             If ColorDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
                 RichTextBox1.ForeColor = ColorDialog1.Color : My.Settings.defforecolor = ColorDialog1.Color
@@ -241,7 +241,7 @@ Partial Public Class Form1
     ''' AllowDrop and EnableAutoDragDrop are switched together so that drag and drop in the box is
     ''' either fully on or fully off.
     ''' </summary>
-    Private Sub wordselect_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dragdropitem.CheckedChanged
+    Private Sub dragdropitem_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dragdropitem.CheckedChanged
         Try
             If dragdropitem.Checked = True Then : RichTextBox1.EnableAutoDragDrop = True : RichTextBox1.AllowDrop = True : My.Settings.dragdrop = True : My.Settings.Save()
                 ElseIf dragdropitem.Checked = False Then : RichTextBox1.EnableAutoDragDrop = False : RichTextBox1.AllowDrop = False : My.Settings.dragdrop = False : My.Settings.Save() : End If
@@ -290,7 +290,7 @@ Partial Public Class Form1
     ''' The contact fields are only written to My.Settings. Unlike the option handlers, nothing here
     ''' calls Save.
     ''' </summary>
-    Private Sub fullnametxtbox_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles nametxtbox.Validating
+    Private Sub nametxtbox_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles nametxtbox.Validating
         Try : My.Settings.name = nametxtbox.Text
         Catch ex As Exception : MessageBox.Show(ex.Message, "Operation Failed", MessageBoxButtons.OK, MessageBoxIcon.Exclamation) : End Try
     End Sub

@@ -39,7 +39,7 @@ Partial Public Class Form1
             MessageBox.Show(ex.Message, "Operation Failed", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
     End Sub
-    Private Sub WebBrowser1_Navigated(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserNavigatedEventArgs) Handles WebBrowser2.Navigated, WebBrowser1.Navigated
+    Private Sub WebBrowser_Navigated(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserNavigatedEventArgs) Handles WebBrowser2.Navigated, WebBrowser1.Navigated
         Try
             currentfile.Text = "Loading..."
             My.Application.DoEvents()
@@ -49,7 +49,7 @@ Partial Public Class Form1
             MessageBox.Show(ex.Message, "Operation Failed", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
     End Sub
-    Private Sub WebBrowser1_Navigating(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserNavigatingEventArgs) Handles WebBrowser2.Navigating, WebBrowser1.Navigating
+    Private Sub WebBrowser_Navigating(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserNavigatingEventArgs) Handles WebBrowser2.Navigating, WebBrowser1.Navigating
         Try
             ' Only the help and contact tabs may load pages. Any navigation started while another
             ' tab is selected is cancelled.
