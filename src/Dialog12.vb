@@ -2,7 +2,7 @@ Public Class Dialog12
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
         Try
-            Me.DialogResult = 1
+            Me.DialogResult = Windows.Forms.DialogResult.OK
             Me.Close()
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Error Occoured", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
