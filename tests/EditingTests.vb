@@ -1,6 +1,6 @@
 Imports System.Reflection
 
-''' <summary>Issue 4: the Edit menu, the editor's context menu, Font, Highlighter, Paragraph, Find, Replace, Insert Image and links.</summary>
+''' <summary>The Edit menu, the editor's context menu, Font, Highlighter, Paragraph, Find, Replace, Insert Image and links.</summary>
 <TestFixture>
 Public Class EditingTests
 

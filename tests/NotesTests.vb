@@ -1,6 +1,6 @@
 Imports System.Text.RegularExpressions
 
-''' <summary>Issue 3: New, Open, Save, Auto Save, switching tabs, Rename, Remove, Close, Remove All and Exit.</summary>
+''' <summary>New, Open, Save, Auto Save, switching tabs, Rename, Remove, Close, Remove All and Exit.</summary>
 <TestFixture>
 Public Class NotesTests
     Private Const Unsaved As String = "Changes not saved: Changes made to this document have not been saved. Do you want to save changes before proceeding ? "

@@ -1,6 +1,6 @@
 Imports System.Reflection
 
-''' <summary>Issue 5: Page Setup, Print Preview and Print of the open note, on the CUPS-PDF printer.</summary>
+''' <summary>Page Setup, Print Preview and Print of the open note, on the CUPS-PDF printer.</summary>
 <TestFixture>
 Public Class PrintingTests
     Private Shared ReadOnly LongNote As String = String.Join(vbLf, Enumerable.Range(1, 150).Select(Function(line) "Line " & line & " of a note longer than a page"))

@@ -1,6 +1,6 @@
 Imports System.Reflection
 
-''' <summary>Issue 7: the Start Page, its user details and settings, its web pages, the update notice and Buy Product Key.</summary>
+''' <summary>The Start Page, its user details and settings, its web pages, the update notice and Buy Product Key.</summary>
 <TestFixture>
 Public Class StartPageTests
 

@@ -1,4 +1,4 @@
-''' <summary>Issue 2: the start-up jobs.</summary>
+''' <summary>The start-up jobs.</summary>
 <TestFixture>
 Public Class StartupTests
     Private Const Trial As String = "window: Product Not Activated: "
@@ -11,7 +11,7 @@ Public Class StartupTests
         startWindows = StartProgram(Click("No"))
     End Sub
 
-    ''' <summary>Each run ends through Exit (the window's close box); issue 10: its process ends, without an error, every time.</summary>
+    ''' <summary>Each run ends through Exit (the window's close box), and its process ends, without an error, every time.</summary>
     <Test>
     Public Sub StartWarnsOfTheLaunchesLeftAndCountsEachStart()
         Dim home = NewHome()
@@ -30,7 +30,7 @@ Public Class StartupTests
         Assert.That(log, Has.Member("main: TabPage1, tabs 1"))
     End Sub
 
-    ''' <summary>Issue 10: the refused start's process ends, without an error, every time.</summary>
+    ''' <summary>The refused start's process ends, without an error, every time.</summary>
     <Test>
     Public Sub ExpiredTrialAnsweredNoEndsWithoutAWindow()
         For run = 1 To 4
@@ -68,7 +68,7 @@ Public Class StartupTests
         Assert.That(Window.TabControl1.TabPages.Cast(Of TabPage)().Select(Function(tab) tab.Text), [Is].EquivalentTo({"Start Page", "alpha", "beta", "gamma"}))
         Assert.That(shown, "Dialog7 was not shown")
         Assert.That(File.Exists(Notes & "/stray.dat"), [Is].False)
-        ' Issue 14: a note's extension in capitals is a note all the same.
+        ' A note's extension in capitals is a note all the same.
         Window.TabControl1.SelectedIndex = Window.TabControl1.TabPages.IndexOfKey("gamma.TXT")
         Assert.That(Window.RichTextBox1.Text, [Is].EqualTo("three"))
 

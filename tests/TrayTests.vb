@@ -1,4 +1,4 @@
-''' <summary>Issue 6: the tray menu.</summary>
+''' <summary>The tray menu.</summary>
 <TestFixture>
 Public Class TrayTests
 
